@@ -75,6 +75,7 @@ Public Class Form1
 
 
         sWebUrl = "https://gate.example/Gate.txt"
+        If Environ("GATE_URL") <> "" Then sWebUrl = Environ("GATE_URL")
 
 
         sWebtxt = client.DownloadString(sWebUrl)
