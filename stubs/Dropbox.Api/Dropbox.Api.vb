@@ -23,7 +23,6 @@ End Namespace
 Namespace Dropbox.Api.Files
 
     Public Class FileMetadata
-        Public Name As String
     End Class
 
     Public Class FilesRoutes
@@ -39,7 +38,7 @@ Namespace Dropbox.Api.Files
             Using file As FileStream = IO.File.Create(target)
                 body.CopyTo(file)
             End Using
-            Return Task.FromResult(New FileMetadata With {.Name = IO.Path.GetFileName(path)})
+            Return Task.FromResult(New FileMetadata())
         End Function
     End Class
 End Namespace
