@@ -51,10 +51,10 @@ Public Class Form1Tests
                         {main.Button2.Enabled, main.Button3.Enabled, main.CheckBox1.Enabled, main.NewPath.Enabled})
     End Sub
 
-    <TestCase("Notice", True)>
-    <TestCase("", False)>
-    Public Sub SecondLineShowsTheNotice(notice As String, shown As Boolean)
-        Dim main As PU1.Form1 = Start("true", notice, "", "")
+    <TestCase("true", "Notice", True)>
+    <TestCase("false", "", False)>
+    Public Sub SecondLineShowsTheNotice(first As String, notice As String, shown As Boolean)
+        Dim main As PU1.Form1 = Start(first, notice, "", "")
         Assert.AreEqual(shown, main.MsgTxt.Visible)
         Assert.AreEqual(notice, main.MsgTxt.Text)
     End Sub
