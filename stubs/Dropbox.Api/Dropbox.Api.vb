@@ -10,13 +10,19 @@ Namespace Dropbox.Api
 
         Public ReadOnly Files As Dropbox.Api.Files.FilesRoutes
         Public ReadOnly Sharing As Dropbox.Api.Sharing.SharingRoutes
+        Private ReadOnly account As String
 
         Public Sub New(oauth2AccessToken As String)
             If String.IsNullOrEmpty(oauth2AccessToken) Then Throw New ArgumentException("An access token is required.")
-            Dim account As String = Path.Combine(Path.GetTempPath(), "Dropbox", oauth2AccessToken)
-            Files = New Dropbox.Api.Files.FilesRoutes(account)
-            Sharing = New Dropbox.Api.Sharing.SharingRoutes(account)
+            account = Path.Combine(Path.GetTempPath(), "Dropbox", oauth2AccessToken)
+            Files = New Dropbox.Api.Files.FilesRoutes(Me)
+            Sharing = New Dropbox.Api.Sharing.SharingRoutes(Me)
         End Sub
+
+        ' Where a path of the account is kept on this machine.
+        Friend Function Stored(dropboxPath As String) As String
+            Return Path.Combine(account, dropboxPath.TrimStart("/"c))
+        End Function
     End Class
 End Namespace
 
@@ -26,14 +32,14 @@ Namespace Dropbox.Api.Files
     End Class
 
     Public Class FilesRoutes
-        Private ReadOnly account As String
+        Private ReadOnly client As DropboxClient
 
-        Friend Sub New(account As String)
-            Me.account = account
+        Friend Sub New(client As DropboxClient)
+            Me.client = client
         End Sub
 
         Public Function UploadAsync(path As String, body As Stream) As Task(Of FileMetadata)
-            Dim target As String = IO.Path.Combine(account, path.TrimStart("/"c))
+            Dim target As String = client.Stored(path)
             Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
             Using file As FileStream = IO.File.Create(target)
                 body.CopyTo(file)
@@ -50,14 +56,14 @@ Namespace Dropbox.Api.Sharing
     End Class
 
     Public Class SharingRoutes
-        Private ReadOnly account As String
+        Private ReadOnly client As DropboxClient
 
-        Friend Sub New(account As String)
-            Me.account = account
+        Friend Sub New(client As DropboxClient)
+            Me.client = client
         End Sub
 
         Public Function CreateSharedLinkAsync(path As String) As Task(Of PathLinkMetadata)
-            If Not File.Exists(IO.Path.Combine(account, path.TrimStart("/"c))) Then
+            If Not File.Exists(client.Stored(path)) Then
                 Return Task.FromException(Of PathLinkMetadata)(New FileNotFoundException("Not found: " & path))
             End If
             ' One path, one key: the first bytes of the path's hash.
