@@ -78,7 +78,15 @@ Public Class Form1
         If Environ("GATE_URL") <> "" Then sWebUrl = Environ("GATE_URL")
 
 
-        sWebtxt = client.DownloadString(sWebUrl)
+        ' An unreachable gate keeps the form locked.
+        Try
+            sWebtxt = client.DownloadString(sWebUrl)
+        Catch ex As WebException
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "تعذر الاتصال")
+            Return
+        Finally
+            client.Dispose()
+        End Try
 
 
         ' Only CR LF separates lines, and empty entries are kept.
@@ -142,22 +150,28 @@ Public Class Form1
 
     Async Sub UploadFile(Filepath As String)
 
-        ' The third line of the settings file is the access token.
-        Dim client As New DropboxClient(GateList.Items(2))
+        Try
+            ' The third line of the settings file is the access token.
+            Dim client As New DropboxClient(GateList.Items(2))
 
 
-        ' The file goes to the storage root under its bare file name.
-        Dim updated As Dropbox.Api.Files.FileMetadata = Await _
-            client.Files.UploadAsync(
-            "/" & IO.Path.GetFileName(Filepath),
-            body:=New FileStream(Filepath, FileMode.Open, FileAccess.Read))
+            ' The file goes to the storage root under its bare file name.
+            Using body As New FileStream(Filepath, FileMode.Open, FileAccess.Read)
+                Dim updated As Dropbox.Api.Files.FileMetadata = Await _
+                    client.Files.UploadAsync(
+                    "/" & IO.Path.GetFileName(Filepath),
+                    body:=body)
+            End Using
 
 
-        Dim Share As Task(Of Dropbox.Api.Sharing.PathLinkMetadata) = client.Sharing.CreateSharedLinkAsync("/" & IO.Path.GetFileName(LocalPath.Text))
+            Dim Share As Task(Of Dropbox.Api.Sharing.PathLinkMetadata) = client.Sharing.CreateSharedLinkAsync("/" & IO.Path.GetFileName(LocalPath.Text))
 
-        NewPath.Text = Replace(Share.Result.Url, "www.dropbox", "dl.dropboxusercontent")
+            NewPath.Text = Replace((Await Share).Url, "www.dropbox", "dl.dropboxusercontent")
 
-        MsgBox("تم رفع الملف " & " /" & IO.Path.GetFileName(LocalPath.Text) & "بنجاح   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "تم الرفع")
+            MsgBox("تم رفع الملف " & " /" & IO.Path.GetFileName(LocalPath.Text) & "بنجاح   ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "تم الرفع")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "تعذر الرفع")
+        End Try
 
         Label1.Visible = False
 

@@ -51,6 +51,14 @@ Public Class Form1Tests
                         {main.Button2.Enabled, main.Button3.Enabled, main.CheckBox1.Enabled, main.NewPath.Enabled})
     End Sub
 
+    <Test>
+    Public Sub UnreachableGateKeepsTheFormLocked()
+        Environment.SetEnvironmentVariable("GATE_URL", "http://127.0.0.1:9/Gate.txt")
+        Dim main As PU1.Form1 = PU1.My.MyProject.Forms.Form1
+        Assert.AreEqual("تعذر الاتصال", Modal(AddressOf main.Show).Text)
+        Assert.IsFalse(main.Button2.Enabled)
+    End Sub
+
     <TestCase("true", "Notice", True)>
     <TestCase("false", "", False)>
     Public Sub SecondLineShowsTheNotice(first As String, notice As String, shown As Boolean)
@@ -107,6 +115,9 @@ Public Class Form1Tests
         Dim stored As String = Path.Combine(Path.GetTempPath(), "Dropbox", "upload-test", "upload-test.png")
         Assert.AreEqual(File.ReadAllBytes(main.LocalPath.Text), File.ReadAllBytes(stored))
         StringAssert.IsMatch("^https://dl\.dropboxusercontent\.com/s/\w+/upload-test\.png\?dl=0$", main.NewPath.Text)
+        Assert.IsFalse(main.Label1.Visible)
+        main.LocalPath.Text = ""
+        Assert.AreEqual("تعذر الرفع", Modal(AddressOf main.Button1.PerformClick).Text)
         Assert.IsFalse(main.Label1.Visible)
     End Sub
 
