@@ -90,7 +90,7 @@ Public Class Form1
 
 
         ' Only CR LF separates lines, and empty entries are kept.
-        linesArray = sWebtxt.Split(New String() {Chr(13) & Chr(10)}, StringSplitOptions.None)
+        linesArray = sWebtxt.Split(New String() {vbCrLf}, StringSplitOptions.None)
 
 
         Dim line As String
